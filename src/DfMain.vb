@@ -218,6 +218,33 @@ Public Class DfMain
 
 #Region "BackGround"
     Private _bisFailed As Boolean = False
+
+    ''' <summary>
+    ''' Counts the active computer accounts with a Windows operating system that have registered with
+    ''' the directory within 90 days, as the current user or with the typed user name and password.
+    ''' </summary>
+    Private Sub BackgroundWorker1_DoWork(sender As Object, e As DoWorkEventArgs)
+        Dim bIntegrated As Boolean = Me.chkIntegratedAuthentification.Checked
+        Try
+            Using oEntry As DirectoryEntry = If(bIntegrated, New DirectoryEntry(), New DirectoryEntry(Nothing, Me.txtUserName.Text, Me.txtPassword.Text)),
+                oSearcher As New DirectorySearcher(oEntry)
+                ' lastLogonTimestamp is a file time; bit 2 of userAccountControl marks a disabled account.
+                oSearcher.Filter = "(&(objectClass=computer)(operatingSystem=Windows*)" &
+                    "(!(userAccountControl:1.2.840.113556.1.4.803:=2))" &
+                    "(lastLogonTimestamp>=" & CStr(Date.Now.AddDays(-90).ToFileTime) & "))"
+                ' A page size makes the server hand back every match, not just its first page.
+                oSearcher.PageSize = 1000
+                Using oResults As SearchResultCollection = oSearcher.FindAll()
+                    _bisFailed = False
+                    Me.BackgroundWorker1.ReportProgress(0, LicenseCount(oResults.Count))
+                End Using
+            End Using
+        Catch ex As Exception
+            _bisFailed = True
+            Me.BackgroundWorker1.ReportProgress(0, If(bIntegrated, GenericError, AuthError))
+        End Try
+    End Sub
+
     ''' <summary>
     ''' Re-enables the panels even when no progress was reported.
     ''' </summary>
