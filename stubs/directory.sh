@@ -8,10 +8,9 @@ set -euo pipefail
 cd "$(dirname "$0")"
 dir=/tmp/brivaro-directory
 if [ -f $dir/slapd.pid ]; then
-  pid=$(cat $dir/slapd.pid)
-  kill "$pid" 2>/dev/null || true
-  while kill -0 "$pid" 2>/dev/null; do sleep 0.1; done
-  rm -f $dir/slapd.pid
+  # slapd removes its pid file once it has shut down; a file that names no slapd is stale.
+  pkill -F $dir/slapd.pid -x slapd || rm -f $dir/slapd.pid
+  while [ -f $dir/slapd.pid ]; do sleep 0.1; done
 fi
 [ "${1:-start}" = stop ] && exit 0
 rm -rf $dir && mkdir -p $dir
