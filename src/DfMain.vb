@@ -185,9 +185,9 @@ Public Class DfMain
         Me.ProgressBar1.MarqueeAnimationSpeed = 50
         Me.BackgroundWorker1.WorkerSupportsCancellation = True
         Me.BackgroundWorker1.WorkerReportsProgress = True
-        ' RunWorkerAsync throws InvalidOperationException while the worker is still busy.
+        ' RunWorkerAsync throws InvalidOperationException while the worker is still busy, so the
+        ' button stays disabled until the worker completes.
         Me.BackgroundWorker1.RunWorkerAsync()
-        Me.btnCalc.Enabled = True
     End Sub
 
 
@@ -246,13 +246,14 @@ Public Class DfMain
     End Sub
 
     ''' <summary>
-    ''' Re-enables the panels even when no progress was reported.
+    ''' Re-enables the panels and btnCalc even when no progress was reported.
     ''' </summary>
     Private Sub BackgroundWorker1_RunWorkerCompleted(sender As Object, e As RunWorkerCompletedEventArgs) Handles BackgroundWorker1.RunWorkerCompleted
         Me.ProgressBar1.Value = 0
         Me.ProgressBar1.Visible = False
         Me.panManualSystems.Enabled = True
         Me.panBase.Enabled = True
+        Me.btnCalc.Enabled = True
     End Sub
 
     ''' <summary>

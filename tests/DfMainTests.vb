@@ -87,6 +87,8 @@ Public Class DfMainTests
 
             oForm.txtPassword.Text = "secret"
             oForm.btnCalc.PerformClick()
+            ' A second click while the count runs must not start the busy worker again.
+            oForm.btnCalc.PerformClick()
             WaitForCount(oForm)
             Assert.Equal(SampleCount, oForm.txtAutoWinSystem.Text)
             Assert.Equal(String.Empty, oForm.lblError.Text)
