@@ -70,7 +70,9 @@ Public Class DfMain
     Public Shared Function GetCurrentDPI(oForm As Form) As Single
         Dim flScalingX As Single
         Try
-            flScalingX = If(oForm IsNot Nothing, oForm.CreateGraphics.DpiX, 0)
+            Using oGraphics As Graphics = If(oForm IsNot Nothing, oForm.CreateGraphics, Nothing)
+                flScalingX = If(oGraphics IsNot Nothing, oGraphics.DpiX, 0)
+            End Using
         Catch ex As Exception
             flScalingX = 96
         End Try
