@@ -283,20 +283,20 @@ Public Class DfMain
 #End Region
 
 #Region "Counters"
-    Private Sub txtManWinSystem_TextChanged(sender As Object, e As EventArgs) Handles nupManWinSystem.ValueChanged, nupManMac.ValueChanged, nupManLinux.ValueChanged, nupHPUX.ValueChanged, nupThinClients.ValueChanged, txtAutoWinSystem.TextChanged
+    Private Sub nupManWinSystem_ValueChanged(sender As Object, e As EventArgs) Handles nupManWinSystem.ValueChanged, nupManMac.ValueChanged, nupManLinux.ValueChanged, nupHPUX.ValueChanged, nupThinClients.ValueChanged, txtAutoWinSystem.TextChanged
         SystemSum()
     End Sub
 
     Private Sub SystemSum()
         Try
-            Dim lAutoWin As Integer = 0
+            Dim iAutoWin As Integer = 0
 
             ' Text that does not parse counts as 0 and is written back as "0".
-            Integer.TryParse((Me.txtAutoWinSystem.Text), lAutoWin)
-            Me.txtAutoWinSystem.Text = CStr(lAutoWin)
+            Integer.TryParse((Me.txtAutoWinSystem.Text), iAutoWin)
+            Me.txtAutoWinSystem.Text = CStr(iAutoWin)
             ' Integer plus Decimal gives a Decimal sum. Each manual box is capped at 100000.
             ' Example: 120 from AD plus 5, 3, 2, 0 and 4 gives 134.
-            Me.txtSystemSum.Text = CStr(lAutoWin + Me.nupManWinSystem.Value + Me.nupManLinux.Value + Me.nupManMac.Value + Me.nupHPUX.Value + Me.nupThinClients.Value)
+            Me.txtSystemSum.Text = CStr(iAutoWin + Me.nupManWinSystem.Value + Me.nupManLinux.Value + Me.nupManMac.Value + Me.nupHPUX.Value + Me.nupThinClients.Value)
         Catch ex As Exception
             Me.txtSystemSum.Text = CStr(0)
         End Try
