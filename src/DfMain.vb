@@ -104,9 +104,6 @@ Public Class DfMain
 
     Private ReadOnly Property LicenseCount(ByVal lCount As Long) As String
         Get
-            If Me.bGerman Then
-            Else
-            End If
             LicenseCount = CStr(lCount)
         End Get
     End Property
@@ -163,7 +160,6 @@ Public Class DfMain
                 oPoint.X = Me.Location.X + (e.X - _iMouseDownX)
                 oPoint.Y = Me.Location.Y + (e.Y - _iMouseDownY)
                 Me.Location = oPoint
-                oPoint = New Point
             End If
         Catch ex As Exception
         End Try
@@ -273,7 +269,7 @@ Public Class DfMain
             If Me.panAuth.Visible = False Then
                 Me.btnAuth.Visible = True
             End If
-            Me.txtAutoWinSystem.Text = CStr(0)
+            Me.txtAutoWinSystem.Text = "0"
         Else
             Me.txtAutoWinSystem.Text = CStr(e.UserState)
             Me.btnAuth.Visible = False
@@ -292,13 +288,13 @@ Public Class DfMain
             Dim iAutoWin As Integer = 0
 
             ' Text that does not parse counts as 0 and is written back as "0".
-            Integer.TryParse((Me.txtAutoWinSystem.Text), iAutoWin)
+            Integer.TryParse(Me.txtAutoWinSystem.Text, iAutoWin)
             Me.txtAutoWinSystem.Text = CStr(iAutoWin)
             ' Integer plus Decimal gives a Decimal sum. Each manual box is capped at 100000.
             ' Example: 120 from AD plus 5, 3, 2, 0 and 4 gives 134.
             Me.txtSystemSum.Text = CStr(iAutoWin + Me.nupManWinSystem.Value + Me.nupManLinux.Value + Me.nupManMac.Value + Me.nupHPUX.Value + Me.nupThinClients.Value)
         Catch ex As Exception
-            Me.txtSystemSum.Text = CStr(0)
+            Me.txtSystemSum.Text = "0"
         End Try
     End Sub
 
